@@ -46,4 +46,37 @@ Module Funzioni_Generiche
 
 
     End Sub
+
+    Public Sub Caricamento_ConfigurazioneSoftware()
+        Dim ff As Integer 'FreeFile number
+
+        ' A missing or unreadable file leaves LinguaSelezionata at its default 0.
+        Try
+            ff = FreeFile()
+            FileOpen(ff, PathApplication + "Configurazione.cfg", OpenMode.Input)
+
+            LinguaSelezionata = CInt(Val(LineInput(ff)))
+
+            FileClose(ff)
+        Catch ex As Exception
+            FileClose(ff)
+        End Try
+
+    End Sub
+
+    Public Sub Salvataggio_ConfigurazioneSoftware()
+        Dim ff As Integer 'FreeFile number
+
+        Try
+            ff = FreeFile()
+            FileOpen(ff, PathApplication + "Configurazione.cfg", OpenMode.Output)
+
+            PrintLine(ff, LinguaSelezionata.ToString)
+
+            FileClose(ff)
+        Catch ex As Exception
+            Call AggiornaFileLOG()
+        End Try
+
+    End Sub
 End Module
