@@ -42,6 +42,20 @@ Public Class AvvioTest
     End Sub
 
     <Fact>
+    Public Sub Lingua_LeDidascalieSeguonoLaLinguaScelta()
+        Dim f As Form1 = Finestra()
+
+        f.ChangeLanguage("1")
+        Assert.Equal(Array_TabellaLingue(1, 1), f.btn_Memorizza.Text)
+        Assert.Equal(Array_TabellaLingue(1, 31), f.ListSelMod.Items(0))
+        Assert.Equal(Array_TabellaLingue(1, 17), f.CheckState_Temp.Text)
+
+        f.ChangeLanguage("0")
+        Assert.Equal("Memorizza Ricetta", f.btn_Memorizza.Text)
+        Assert.Equal("Temperatura (°C):", f.CheckState_Temp.Text)
+    End Sub
+
+    <Fact>
     Public Sub Informazioni_MostraTitoloEVersione()
         Dim f As Form1 = Finestra()
         Dim Titolo As String = ""
