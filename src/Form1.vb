@@ -606,6 +606,7 @@ Public Class Form1
                                             ' Without this, the second of two adjacent ingredients
                                             ' of the deleted step would stay behind.
                                             i -= 1
+                                            IndiceGenerale_StepIngrediente -= 1
                                         End If
                                     Next
 
@@ -650,7 +651,8 @@ Public Class Form1
                         ' Keeps ingredients ordered by step: the new one goes in front of the
                         ' first ingredient that belongs to a later step. With references 1, 1, 3
                         ' and target step 2, i becomes 3, the step-3 ingredient moves up one slot
-                        ' and the new one is stored at position 3.
+                        ' and the new one is stored at position 3. With no later step's
+                        ' ingredient it goes into the first free slot, the one just counted.
                         For i = 1 To 20
 
                             If (Array_StepIngredienti(i - 1).StepRiferimento > IndiceModifica_StepRicetta) And (StepInserito = False) Then
@@ -672,6 +674,7 @@ Public Class Form1
                             End If
 
                         Next
+                        If StepInserito = False Then MemorizzaStepIngrediente(IndiceGenerale_StepIngrediente, IndiceModifica_StepRicetta)
 
                         OperazioneModificaRicetta = EnumModificaRicetta.ATTESA
                         FinestraSelezionata(GroupBox_Modify2)
