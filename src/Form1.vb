@@ -213,9 +213,6 @@ Public Class Form1
             Me.lbl_HeaderRicetta.Text = Array_TabellaLingue(LinguaSelezionata, 2) & " - STEP " & Indice.ToString & "/" & MaxIndice.ToString
         End If
 
-
-        Me.ComboBox_Velocita.SelectedIndex = Array_StepRicetta(Indice - 1).Velocita
-
         ' Gestione temperatura
         If Array_StepRicetta(Indice - 1).Temperatura = 255 Then
             ' A Temperatura of 255 marks a step without temperature.
@@ -237,6 +234,9 @@ Public Class Form1
             End If
 
         End If
+
+        ' The speed comes after the temperature box, which speed 0 needs checked.
+        Me.ComboBox_Velocita.SelectedIndex = Array_StepRicetta(Indice - 1).Velocita
 
         ' Gestione Tempo
 
@@ -342,7 +342,7 @@ Public Class Form1
             NomeRicettaDaModificare = ListBox1.SelectedItem.ToString
             SD_card_LeggiRicetta_da_File("USER\USER.XML", NomeRicettaDaModificare)
             TextBox1.Text = NomeRicettaDaModificare
-            TextBox2.Text = ""
+            TextBox2.Text = DescrizioneNuovaRicetta
             FinestraSelezionata(GroupBox_Mem1)
         End If
     End Sub
@@ -595,18 +595,23 @@ Public Class Form1
                                     Next
 
                                     ' Removes every ingredient tied to the deleted step by
-                                    ' shifting the ingredients that follow it down over it.
+                                    ' shifting the ingredients that follow it down over it and
+                                    ' emptying slot 20; a later step's ingredient goes down with
+                                    ' its step.
                                     For i = 1 To 20
                                         If Array_StepIngredienti(i - 1).StepRiferimento = IndiceModifica_StepRicetta Then
                                             For j = i To 19
                                                 Array_StepIngredienti(j - 1) = Array_StepIngredienti(j)
                                             Next
+                                            Array_StepIngredienti(19) = Nothing
                                             ' The counter is stepped back so the slot that has
                                             ' just received the next ingredient is checked again.
                                             ' Without this, the second of two adjacent ingredients
                                             ' of the deleted step would stay behind.
                                             i -= 1
                                             IndiceGenerale_StepIngrediente -= 1
+                                        ElseIf Array_StepIngredienti(i - 1).StepRiferimento > IndiceModifica_StepRicetta Then
+                                            Array_StepIngredienti(i - 1).StepRiferimento -= 1
                                         End If
                                     Next
 

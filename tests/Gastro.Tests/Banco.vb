@@ -51,9 +51,10 @@ Module Banco
     End Sub
 
     ''' <summary>Stores a recipe of one step and one ingredient through the store screens.</summary>
-    Public Sub MemorizzaRicetta(ByVal f As Form1, ByVal Nome As String, ByVal Ingrediente As String)
+    Public Sub MemorizzaRicetta(ByVal f As Form1, ByVal Nome As String, ByVal Ingrediente As String, Optional ByVal Descrizione As String = "")
         Premi(f.btn_Memorizza)
         f.TextBox1.Text = Nome
+        f.TextBox2.Text = Descrizione
         Premi(f.PictureBox8)
         f.Step_Utensile.SelectedIndex = 2
         f.ComboBox_Velocita.SelectedIndex = 3

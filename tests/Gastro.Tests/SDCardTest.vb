@@ -66,13 +66,14 @@ Public Class SDCardTest
     Public Sub Modifica_RiscriveLaRicettaAlSuoPosto()
         Dim Card As String = NuovaCard()
         Dim f As Form1 = Finestra()
-        MemorizzaRicetta(f, "Pane", "Farina")
+        MemorizzaRicetta(f, "Pane", "Farina", "Pane di semola")
         MemorizzaRicetta(f, "Pizza", "Mozzarella")
 
         Premi(f.btn_Modifica)
         f.ListBox1.SelectedIndex = 0
         Premi(f.PictureBox8)
         Assert.Equal("PANE", f.TextBox1.Text)
+        Assert.Equal("PANE DI SEMOLA", f.TextBox2.Text)
         Premi(f.PictureBox8)
         f.ListSelMod.SelectedIndex = 4
         Premi(f.PictureBox8)
@@ -87,6 +88,7 @@ Public Class SDCardTest
         Assert.Equal(83, Righe.Length)
         Assert.Equal("<H><U>002", Righe(0))
         Assert.StartsWith("<R>1<Y>PANE__", Righe(1))
+        Assert.Contains("<K>PANE DI SEMOLA__###", Righe(1))
         Assert.Contains("<M>FARINA__###", Righe(22))
         Assert.Contains("<Q>0250", Righe(22))
         Assert.StartsWith("<R>1<Y>PIZZA__", Righe(42))
