@@ -589,10 +589,11 @@ Public Class Form1
                                 ' Pulizia index 20 AND index 1
                                 Try
                                     ' Shifts every later step down one slot over the deleted one,
-                                    ' across the 20-slot table (indices 0 to 19).
+                                    ' across the 20-slot table (indices 0 to 19), and empties slot 20.
                                     For i = IndiceModifica_StepRicetta To 19
                                         Array_StepRicetta(i - 1) = Array_StepRicetta(i)
                                     Next
+                                    Array_StepRicetta(19) = Nothing
 
                                     ' Removes every ingredient tied to the deleted step by
                                     ' shifting the ingredients that follow it down over it and
@@ -702,10 +703,11 @@ Public Class Form1
                                 ' Pulizia index 20 AND index 1
                                 Try
                                     ' Shifts the later ingredients down one slot over the deleted
-                                    ' one.
+                                    ' one and empties slot 20.
                                     For i = IndiceModifica_StepIngrediente To 19
                                         Array_StepIngredienti(i - 1) = Array_StepIngredienti(i)
                                     Next
+                                    Array_StepIngredienti(19) = Nothing
                                     IndiceGenerale_StepIngrediente -= 1
                                 Catch MyException
                                 End Try
