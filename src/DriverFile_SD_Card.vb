@@ -108,7 +108,7 @@ Module DriverFile_SD_Card
             For lineNumber = 1 To Array_DriveRemovibili.Count
                 Application.DoEvents()
                 Path_Drive = CStr(Array_DriveRemovibili(lineNumber - 1) + PATH_SAVE_RICETTA)
-                If File.Exists(Path_Drive) Then
+                If File.Exists(Path_Drive) And CStr(Array_DriveRemovibili(lineNumber - 1)) = Drive_Card_Select Then
                     ' Maximum is the file length in bytes. The fields added below leave out the
                     ' '<' delimiters and the line breaks, so their total stays under it.
                     frmWork.ProgressBar1.Maximum = CInt(FileLen(Path_Drive))
@@ -147,7 +147,7 @@ Module DriverFile_SD_Card
                             End Try
                         End While
                     End Using
-                    ' Only the first removable drive that holds the file is read.
+                    ' Only the chosen card is read, the one that later saves and loads use.
                     Exit For
                 End If
             Next
@@ -344,6 +344,7 @@ Module DriverFile_SD_Card
         Dim Std_Formata_Invio_Ricetta As Boolean = False
 
         Dim x As Integer
+        Dim reader As IO.StreamReader = Nothing
 
 
 
@@ -391,7 +392,7 @@ Module DriverFile_SD_Card
 
                     ' Reading as UTF-8 drops the byte-order mark that ADODB.Stream writes with the
                     ' UTF-8 charset. That keeps the first line starting with "<H>".
-                    Dim reader As New IO.StreamReader(PathNome & FileSave, System.Text.Encoding.UTF8)
+                    reader = New IO.StreamReader(PathNome & FileSave, System.Text.Encoding.UTF8)
                     While reader.EndOfStream = False
                         Letto = reader.ReadLine
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Letto)
@@ -516,6 +517,7 @@ Module DriverFile_SD_Card
                 Call Generic_Error_Message(Array_TabellaLingue(LinguaSelezionata, 87))
             End If
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             Call AggiornaFileLOG()
             Call SendErrorMessage()
         End Try
@@ -606,6 +608,7 @@ Module DriverFile_SD_Card
         Dim indice_Step As Integer
         Dim indice_ingrediente As Integer
         Dim Valore_Flag As Integer
+        Dim reader As IO.StreamReader = Nothing
 
         Path_Cartella = IO.Path.GetDirectoryName(FileSave)
         FileNoHeaderDeleteRicetta = False
@@ -623,7 +626,7 @@ Module DriverFile_SD_Card
                 ResetTabelleRicetta()
                 If File.Exists(PathNome & FileSave) Then
                     frmWork.ProgressBar1.Maximum = CInt(FileLen(PathNome & FileSave) * 2)
-                    Dim reader As New IO.StreamReader(PathNome & FileSave, System.Text.Encoding.UTF8)
+                    reader = New IO.StreamReader(PathNome & FileSave, System.Text.Encoding.UTF8)
                     While reader.EndOfStream = False
                         ValoreLetto = reader.ReadLine
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(ValoreLetto)
@@ -755,6 +758,8 @@ Module DriverFile_SD_Card
                         End If
                     End While
                     reader.Close()
+                    ' Each header read overwrote the name; the loaded recipe keeps its own.
+                    NomeNuovaRicetta = NomeRicetta
                 Else
                     'non c'è nessun file
                     Call Generic_Error_Message(Array_TabellaLingue(LinguaSelezionata, 88))
@@ -764,6 +769,7 @@ Module DriverFile_SD_Card
                 Call Generic_Error_Message(Array_TabellaLingue(LinguaSelezionata, 87))
             End If
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             Call AggiornaFileLOG()
             Call SendErrorMessage()
         End Try
@@ -793,6 +799,7 @@ Module DriverFile_SD_Card
         FileNoHeaderDeleteRicetta = False
 
         Dim Riga As String
+        Dim reader As IO.StreamReader = Nothing
         Dim CampoTest As String
 
         Try
@@ -820,7 +827,7 @@ Module DriverFile_SD_Card
                     frmWork.ProgressBar1.Maximum = CInt(FileLen(PathNome & FileSave) * 2 + 4000)
 
                     ' inizio letura file per cancellare ricetta
-                    Dim reader As New IO.StreamReader(PathNome & FileSave, System.Text.Encoding.UTF8)
+                    reader = New IO.StreamReader(PathNome & FileSave, System.Text.Encoding.UTF8)
                     While reader.EndOfStream = False
                         Letto = reader.ReadLine
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Letto)
@@ -908,6 +915,7 @@ Module DriverFile_SD_Card
             End If
         Catch ex As Exception
             FileClose(NumeroFile)
+            If reader IsNot Nothing Then reader.Close()
             Call AggiornaFileLOG()
             Call SendErrorMessage()
         End Try
@@ -938,6 +946,7 @@ Module DriverFile_SD_Card
         FileNoHeaderDeleteRicetta = False
 
         Dim Riga As String
+        Dim reader As IO.StreamReader = Nothing
         Dim CampoTest As String
         Dim RicettaModificata As Boolean
 
@@ -964,7 +973,7 @@ Module DriverFile_SD_Card
 
                     frmWork.ProgressBar1.Maximum = CInt(FileLen(PathNome & FileSave) * 2 + 4000)
 
-                    Dim reader As New IO.StreamReader(PathNome & FileSave, System.Text.Encoding.UTF8)
+                    reader = New IO.StreamReader(PathNome & FileSave, System.Text.Encoding.UTF8)
                     While reader.EndOfStream = False
                         Letto = reader.ReadLine
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Letto)
@@ -1058,15 +1067,15 @@ Module DriverFile_SD_Card
                     FileWriter.SaveToFile(PathNome & FileSave, FileFlag)
                     FileWriter.Close()
                     FileWriter = Nothing
+                    FileTrovato = True  ' tutto ok , ho caricato il file. e ho scritto la ricetta corrente
                 End If
-
-                FileTrovato = True  ' tutto ok , ho caricato il file. e ho scritto la ricetta corrente
             Else
                 'salvataggio fallito
                 Call Generic_Error_Message(Array_TabellaLingue(LinguaSelezionata, 87))
             End If
         Catch ex As Exception
             FileClose(NumeroFile)
+            If reader IsNot Nothing Then reader.Close()
             Call AggiornaFileLOG()
             Call SendErrorMessage()
         End Try

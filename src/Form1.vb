@@ -254,9 +254,13 @@ Public Class Form1
 
         ' Gestione Utensile
         Try
-            ' Tools are matched by their text in the current language. If the assignment throws,
-            ' index 1 is shown, which is the first tool after the blank entry.
-            Me.Step_Utensile.SelectedItem = Array_StepRicetta(Indice - 1).Utensile
+            ' Tools are matched by their text in the current language, as the card keeps it: upper
+            ' case and cut to 32 characters. A text not in the list shows index 1, which is the
+            ' first tool after the blank entry.
+            Me.Step_Utensile.SelectedIndex = 1
+            For Each Voce As Object In Me.Step_Utensile.Items
+                If UCase(Mid(Voce.ToString, 1, 32)) = UCase(Mid(Array_StepRicetta(Indice - 1).Utensile, 1, 32)) Then Me.Step_Utensile.SelectedItem = Voce
+            Next
         Catch MyException
 
             Me.Step_Utensile.SelectedIndex = 1
@@ -358,6 +362,9 @@ Public Class Form1
             Select Case ListSelMod.SelectedIndex
 
                 Case 0
+                    ' A recipe has 20 step slots; with all of them used nothing opens, as btn_NewStep
+                    ' is disabled then.
+                    If IndiceGenerale_StepRicetta >= MAX_STEP_RICETTA Then Exit Select
                     OperazioneModificaRicetta = EnumModificaRicetta.NUOVO_STEP
                     FinestraSelezionata(GroupBox_Mem2)
 
@@ -383,6 +390,8 @@ Public Class Form1
 
                 Case 3
 
+                    ' Likewise for the 20 ingredient slots.
+                    If IndiceGenerale_StepIngrediente >= MAX_STEP_INGREDIENTE Then Exit Select
                     OperazioneModificaRicetta = EnumModificaRicetta.NUOVO_INGREDIENTE
                     FinestraSelezionata(GroupBox_Mem3)
                     ' A new ingredient starts out tied to step 1; the + and - keys move it to
@@ -792,7 +801,10 @@ Public Class Form1
             Case EnumEsecuzioneProgramma.MODIFICA
 
                 If OperazioneModificaRicetta = EnumModificaRicetta.NUOVO_STEP Then
-                    IndiceGenerale_StepRicetta -= 1
+                    ' Only the count of a blank screen still open is taken back; a step already
+                    ' stored with Enter stays when ESC leaves the choice screen.
+                    If GroupBox_Mem2.Visible Then IndiceGenerale_StepRicetta -= 1
+                    If GroupBox_Mem3.Visible Then IndiceGenerale_StepIngrediente -= 1
                     OperazioneModificaRicetta = EnumModificaRicetta.ATTESA
                     FinestraSelezionata(GroupBox_Modify2)
                 ElseIf OperazioneModificaRicetta = EnumModificaRicetta.NUOVO_INGREDIENTE Then

@@ -37,7 +37,7 @@ Module Funzioni_Generiche
             ff = FreeFile() 'get a free file handle
             FileOpen(ff, PathApplication + "Status.log", OpenMode.Append) 'open the file
 
-            PrintLine(ff, Format(Now, "dd/MM/yyyy hh:mm:ss") & " - " & Msg) 'write out data - you can totally define what gets written here  
+            PrintLine(ff, Format(Now, "dd/MM/yyyy HH:mm:ss") & " - " & Msg) 'write out data - you can totally define what gets written here  
 
             FileClose(ff) 'always close!
         Catch ex As Exception

@@ -700,7 +700,7 @@ Module Variabili
         Array_TabellaLingue(6, 10) = "Elimina"
         Array_TabellaLingue(6, 11) = "Modifica"
 
-        Array_TabellaLingue(6, 12) = "(max. 56 carácteres)"
+        Array_TabellaLingue(6, 12) = "(max. 50 carácteres)"
         Array_TabellaLingue(6, 13) = "Descripción:"
         Array_TabellaLingue(6, 14) = "Título Receta:"
         Array_TabellaLingue(6, 15) = "Funciones:"
@@ -819,9 +819,9 @@ Module Variabili
         Array_TabellaLingue(7, 34) = "YENÝ MALZEME"
         Array_TabellaLingue(7, 35) = "MALZEMEYÝ DEÐÝÞTÝR"
         Array_TabellaLingue(7, 36) = "MALZEMEYÝ SÝL"
-        Array_TabellaLingue(7, 37) = "FINE MODIFICA"
+        Array_TabellaLingue(7, 37) = "DÜZENLEMEYÝ BÝTÝR"
 
-        Array_TabellaLingue(7, 38) = "DÜZENLEMEYÝ BÝTÝR"
+        Array_TabellaLingue(7, 38) = "CREAMING PADDLE"
 
         'costanti per messaggi
         Array_TabellaLingue(7, 50) = "Tarifte adým yok"
@@ -895,7 +895,7 @@ Module Variabili
         Array_TabellaLingue(8, 38) = "congelamento pá"
         Array_TabellaLingue(8, 50) = "Nenhum passo assinalado na receita"
         Array_TabellaLingue(8, 51) = "Nenhum ingrediente assinalado na receita"
-        Array_TabellaLingue(8, 52) = "Nenhum ingrediente assinalado na receita ?"
+        Array_TabellaLingue(8, 52) = "Cancelar a memorização da receita?"
         Array_TabellaLingue(8, 53) = "Eliminar o passo seleccionado? ?"
         Array_TabellaLingue(8, 54) = "Tem a certeza que quer eliminar este item? ?"
         Array_TabellaLingue(8, 55) = "Eliminar o ingrediente seleccionado? ?"

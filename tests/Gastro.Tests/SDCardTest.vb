@@ -60,6 +60,10 @@ Public Class SDCardTest
         Assert.Equal("MOZZARELLA", Array_StepIngredienti(0).Ingrediente)
         Assert.Equal(500, Array_StepIngredienti(0).Quantita)
         Assert.Equal(1, Array_StepIngredienti(0).StepRiferimento)
+
+        ' A recipe followed by others keeps its own name.
+        SD_card_LeggiRicetta_da_File(FILE_RICETTE, "PANE")
+        Assert.Equal("PANE", NomeNuovaRicetta)
     End Sub
 
     <Fact>
@@ -114,7 +118,10 @@ Public Class SDCardTest
     <Fact>
     Public Sub SceltaCard_ConPiuCardChiedeQualeUsare()
         Dim Prima As String = NuovaCard()
+        Dim f As Form1 = Finestra()
+        MemorizzaRicetta(f, "Pane", "Farina")
         Dim Seconda As String = NuovaCard()
+        MemorizzaRicetta(f, "Pizza", "Mozzarella")
         Environment.SetEnvironmentVariable("SD_CARD", Prima & ":" & Seconda)
 
         AllaComparsa(Of FrmSel_SDCard)(Sub(d)
@@ -122,9 +129,11 @@ Public Class SDCardTest
                                            d.ListBox1.SelectedIndex = 1
                                            Premi(d.btn_OK)
                                        End Sub)
-        Assert.True(SD_card_TabellaDrive_Removibili(True))
+        Assert.True(SD_Card_CaricaNomiRicette())
         Assert.True(Conferma_SDCard)
         Assert.Equal(Seconda & IO.Path.DirectorySeparatorChar, Drive_Card_Select)
+        ' The names come from the chosen card.
+        Assert.Equal(New Object() {"PIZZA"}, Array_NomiRicetteCard.ToArray())
 
         ' Closing the dialog without a choice leaves no card chosen.
         AllaComparsa(Of FrmSel_SDCard)(Sub(d) d.Close())
