@@ -26,8 +26,13 @@ Module Banco
         Return Cartella
     End Function
 
+    ''' <summary>USER\USER.XML on the card in Cartella.</summary>
+    Public Function PercorsoRicette(ByVal Cartella As String) As String
+        Return IO.Path.Combine(Cartella, "USER", "USER.XML")
+    End Function
+
     Public Function FileRicette(ByVal Cartella As String) As String()
-        Return IO.File.ReadAllLines(IO.Path.Combine(Cartella, "USER", "USER.XML"))
+        Return IO.File.ReadAllLines(PercorsoRicette(Cartella))
     End Function
 
     ''' <summary>Raises Click through the control's own OnClick, as a mouse click does.</summary>

@@ -80,7 +80,7 @@ Public Class ModificaTest
             Righe(i + 20) = Righe(22)
         Next
         Righe(1) = Righe(1).Replace("<W>01<Z>01", "<W>20<Z>20")
-        IO.File.WriteAllLines(IO.Path.Combine(Card, "USER", "USER.XML"), Righe)
+        IO.File.WriteAllLines(PercorsoRicette(Card), Righe)
         ApriElencoModifiche(f)
 
         f.ListSelMod.SelectedIndex = 0
@@ -106,7 +106,7 @@ Public Class ModificaTest
         Righe(4) = Righe(2).Replace("<L>LAME+MISCELATORE", "<L>BLADES")
         Righe(2) = Righe(2).Replace("<L>LAME+MISCELATORE", "<L>LAMINAS + TAMPA")
         Righe(1) = Righe(1).Replace("<W>01", "<W>03")
-        IO.File.WriteAllLines(IO.Path.Combine(Card, "USER", "USER.XML"), Righe)
+        IO.File.WriteAllLines(PercorsoRicette(Card), Righe)
         Try
             LinguaSelezionata = 8
             f.ChangeLanguage("8")

@@ -21,7 +21,7 @@ Public Class SDCardTest
         Assert.Equal("<S>0", Righe(3).Substring(0, 4))
         Assert.StartsWith("<I><X>01<M>FARINA__###", Righe(22))
         Assert.Contains("<Q>0500<D>G__###", Righe(22))
-        Assert.Equal(New Byte() {&HEF, &HBB, &HBF}, IO.File.ReadAllBytes(IO.Path.Combine(Card, "USER", "USER.XML")).Take(3).ToArray())
+        Assert.Equal(New Byte() {&HEF, &HBB, &HBF}, IO.File.ReadAllBytes(PercorsoRicette(Card)).Take(3).ToArray())
     End Sub
 
     <Fact>
@@ -195,7 +195,7 @@ Public Class SDCardTest
         Dim Card As String = NuovaCard()
         Dim f As Form1 = Finestra()
         MemorizzaRicetta(f, "Pane", "Farina")
-        Dim Percorso As String = IO.Path.Combine(Card, "USER", "USER.XML")
+        Dim Percorso As String = PercorsoRicette(Card)
         IO.File.WriteAllText(Percorso, IO.File.ReadAllText(Percorso).Replace("<R>1<Y>PANE", "<R>0<Y>PANE"))
 
         MemorizzaRicetta(f, "Pizza", "Mozzarella")
