@@ -492,7 +492,7 @@ Public Class Form1
     ''' <summary>
     ''' Starts storing a new recipe. Nothing changes unless the recipe names load.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Memorizza.Click
+    Private Sub btn_Memorizza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Memorizza.Click
 
         'Carica Nomi Ricette
         If SD_Card_CaricaNomiRicette() = True Then
