@@ -84,9 +84,9 @@ Module DriverFile_SD_Card
     End Function
 
     Public Function SD_Card_CaricaNomiRicette() As Boolean
-        Dim commaFields() As String
-        Dim fieldCount As Integer
-        Dim lineNumber As Integer
+        Dim Campi() As String
+        Dim Indice As Integer
+        Dim IndiceDrive As Integer
         Dim Path_Drive As String
         Dim FileTrovato As Boolean = False
         Dim ErroreScrivi As Boolean
@@ -105,10 +105,10 @@ Module DriverFile_SD_Card
         'recupero la tabella delle Drive removibili.
         If SD_card_TabellaDrive_Removibili(True) = True Then
             Call AvvioFormAttesa()
-            For lineNumber = 1 To Array_DriveRemovibili.Count
+            For IndiceDrive = 1 To Array_DriveRemovibili.Count
                 Application.DoEvents()
-                Path_Drive = CStr(Array_DriveRemovibili(lineNumber - 1) + PATH_SAVE_RICETTA)
-                If File.Exists(Path_Drive) And CStr(Array_DriveRemovibili(lineNumber - 1)) = Drive_Card_Select Then
+                Path_Drive = CStr(Array_DriveRemovibili(IndiceDrive - 1) + PATH_SAVE_RICETTA)
+                If File.Exists(Path_Drive) And CStr(Array_DriveRemovibili(IndiceDrive - 1)) = Drive_Card_Select Then
                     ' Maximum is the file length in bytes. The fields added below leave out the
                     ' '<' delimiters and the line breaks, so their total stays under it.
                     frmWork.ProgressBar1.Maximum = CInt(FileLen(Path_Drive))
@@ -125,23 +125,23 @@ Module DriverFile_SD_Card
                             ' message is shown after the whole file is read.
                             Try
                                 Application.DoEvents()
-                                commaFields = reader.ReadFields
+                                Campi = reader.ReadFields
 
                                 ' processo contenuto riga
                                 ' per ogni campo faccio qualcosa
-                                For fieldCount = 1 To commaFields.Length
-                                    frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(commaFields(fieldCount - 1))
-                                    CampoTest = Mid(commaFields(fieldCount - 1), 1, 2)
+                                For Indice = 1 To Campi.Length
+                                    frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Campi(Indice - 1))
+                                    CampoTest = Mid(Campi(Indice - 1), 1, 2)
                                     If CampoTest = "Y>" Then
-                                        Lettura = Mid(commaFields(fieldCount - 1), 3)
+                                        Lettura = Mid(Campi(Indice - 1), 3)
                                         ' Keeps the name up to the "__" marker: "Y>PANE__###"
                                         ' gives "PANE".
                                         Array_NomiRicetteCard.Add(Mid(Lettura, 1, InStr(1, Lettura, "__") - 1))
                                     End If
                                     If CampoTest = "U>" Then
-                                        IndiceGenerale_Ricette = CInt(Val(Mid(commaFields(fieldCount - 1), 3)))
+                                        IndiceGenerale_Ricette = CInt(Val(Mid(Campi(Indice - 1), 3)))
                                     End If
-                                Next fieldCount
+                                Next Indice
                             Catch ex As Exception
                                 ErroreScrivi = True
                             End Try
@@ -330,12 +330,12 @@ Module DriverFile_SD_Card
     ''' </summary>
     Public Function SD_card_SalvaNuovaRicetta(ByVal FileSave As String) As Boolean
         Dim Path_Cartella As String
-        Dim Path() As String
+        Dim Campi() As String
         Dim PathNome As String
         Dim FileTrovato As Boolean = False
         Dim FileNoHeaderDeleteRicetta As Boolean
         Dim Letto As String
-        Dim ContaRitornoCarrello As Byte
+        Dim IndiceCampoRicetta As Byte
 
         Dim Array_StampaFileDiTesto As New ArrayList
         Dim Riga As String
@@ -360,7 +360,7 @@ Module DriverFile_SD_Card
         'recupero il nome della sd card da usare.
         Dim CarsoreLettoGenerale As Boolean = True
         Dim CampoTest As String
-        Dim Descrizione As String = ""
+        Dim TestoFile As String = ""
         Try
             Array_StampaFileDiTesto.Clear()
 
@@ -397,14 +397,14 @@ Module DriverFile_SD_Card
                         Letto = reader.ReadLine
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Letto)
                         Application.DoEvents()
-                        Path = Split(Letto, "<")
+                        Campi = Split(Letto, "<")
                         ' leggo il contenuto del campo file (STD)
                         TestoCampoFile = Mid(Letto, 1, 3)
                         If TestoCampoFile = CAMPO_HEADER_FILE Then
-                            For x = 1 To Path.Length
-                                CampoTest = Mid(Path(x - 1), 1, 2)
+                            For x = 1 To Campi.Length
+                                CampoTest = Mid(Campi(x - 1), 1, 2)
                                 If CampoTest = "U>" Then
-                                    IndiceGenerale_Ricette = CInt(Val(Mid(Path(x - 1), 3)))
+                                    IndiceGenerale_Ricette = CInt(Val(Mid(Campi(x - 1), 3)))
                                 End If
                             Next x
                             ' incrementare file ricette
@@ -412,11 +412,11 @@ Module DriverFile_SD_Card
                             Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_FILE, 0)
                             Array_StampaFileDiTesto.Add(Riga)
                         ElseIf TestoCampoFile = CAMPO_HEADER_RICETTA Then
-                            ContaRitornoCarrello = 1
-                            For x = 1 To Path.Length
-                                CampoTest = Mid(Path(x - 1), 1, 2)
+                            IndiceCampoRicetta = 1
+                            For x = 1 To Campi.Length
+                                CampoTest = Mid(Campi(x - 1), 1, 2)
                                 If CampoTest = "R>" Then
-                                    ContaRitornoCarrello = CByte(Val(Mid(Path(x - 1), 3)))
+                                    IndiceCampoRicetta = CByte(Val(Mid(Campi(x - 1), 3)))
                                 End If
                             Next x
                             Std_Formata_Invio_Ricetta = False
@@ -424,7 +424,7 @@ Module DriverFile_SD_Card
                             ' new recipe takes its place. The slot's old step and ingredient lines
                             ' are dropped, because Std_Formata_Invio_Ricetta stays True until the
                             ' next header line.
-                            If ContaRitornoCarrello = 0 And CarsoreLettoGenerale = True Then 'scopro dove scrivere la ricetta
+                            If IndiceCampoRicetta = 0 And CarsoreLettoGenerale = True Then 'scopro dove scrivere la ricetta
                                 CarsoreLettoGenerale = False
                                 Std_Formata_Invio_Ricetta = True ' faccio scrittura testine_ ricetta ecc. 
                             End If
@@ -493,7 +493,7 @@ Module DriverFile_SD_Card
 
                 'salvo linea file nella cartella e su sd card
 
-                Descrizione = ""
+                TestoFile = ""
                 ' SaveToFile option 2 overwrites an existing file. The whole file is rebuilt in
                 ' memory and written in one call.
                 Dim FileFlag As Byte = 2
@@ -505,9 +505,9 @@ Module DriverFile_SD_Card
                     frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Array_StampaFileDiTesto(x - 1))
                     ' Every line is upper-cased on output, including lines copied from the old
                     ' file, so stored names are always upper case.
-                    Descrizione = Descrizione + UCase(Array_StampaFileDiTesto(x - 1)) + vbCrLf
+                    TestoFile = TestoFile + UCase(Array_StampaFileDiTesto(x - 1)) + vbCrLf
                 Next x
-                FileWriter.WriteText(Descrizione)
+                FileWriter.WriteText(TestoFile)
                 FileWriter.SaveToFile(PathNome & FileSave, FileFlag)
                 FileWriter.Close()
                 FileWriter = Nothing
@@ -596,7 +596,7 @@ Module DriverFile_SD_Card
     ''' </summary>
     Public Sub SD_card_LeggiRicetta_da_File(ByVal FileSave As String, ByVal NomeRicetta As String)
         Dim Path_Cartella As String
-        Dim Path() As String
+        Dim Campi() As String
         Dim PathNome As String
 
         Dim FileNoHeaderDeleteRicetta As Boolean
@@ -631,29 +631,29 @@ Module DriverFile_SD_Card
                         ValoreLetto = reader.ReadLine
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(ValoreLetto)
                         Application.DoEvents()
-                        Path = Split(ValoreLetto, "<")
+                        Campi = Split(ValoreLetto, "<")
                         ' leggo il contenuto del campo file (STD)
                         TestoCampoFile = Mid(ValoreLetto, 1, 3)
                         If TestoCampoFile = CAMPO_HEADER_RICETTA Then 'ho trovato testata che mi indica inizio di una ricetta
                             ' memorizzo il nome della ricetta e controllo che esista.
-                            For Indice = 1 To Path.Length
-                                If Mid(Path(Indice - 1), 1, 2) = "Y>" Then
-                                    NomeNuovaRicetta = Recupera_testo_da_file(Path(Indice - 1))
+                            For Indice = 1 To Campi.Length
+                                If Mid(Campi(Indice - 1), 1, 2) = "Y>" Then
+                                    NomeNuovaRicetta = Recupera_testo_da_file(Campi(Indice - 1))
                                 End If
 
                                 ' se NomeRicetta ok leggo parametri
                                 If NomeNuovaRicetta = NomeRicetta Then
-                                    If Mid(Path(Indice - 1), 1, 2) = "K>" Then
-                                        DescrizioneNuovaRicetta = Recupera_testo_da_file(Path(Indice - 1))
+                                    If Mid(Campi(Indice - 1), 1, 2) = "K>" Then
+                                        DescrizioneNuovaRicetta = Recupera_testo_da_file(Campi(Indice - 1))
                                     End If
-                                    If Mid(Path(Indice - 1), 1, 2) = "W>" Then
-                                        IndiceGenerale_StepRicetta = Recupera_valore_da_file(Path(Indice - 1))
+                                    If Mid(Campi(Indice - 1), 1, 2) = "W>" Then
+                                        IndiceGenerale_StepRicetta = Recupera_valore_da_file(Campi(Indice - 1))
                                     End If
-                                    If Mid(Path(Indice - 1), 1, 2) = "Z>" Then
-                                        IndiceGenerale_StepIngrediente = Recupera_valore_da_file(Path(Indice - 1))
+                                    If Mid(Campi(Indice - 1), 1, 2) = "Z>" Then
+                                        IndiceGenerale_StepIngrediente = Recupera_valore_da_file(Campi(Indice - 1))
                                     End If
-                                    If Mid(Path(Indice - 1), 1, 2) = "O>" Then
-                                        IndiceGenerale_Operazioni = Recupera_valore_da_file(Path(Indice - 1))
+                                    If Mid(Campi(Indice - 1), 1, 2) = "O>" Then
+                                        IndiceGenerale_Operazioni = Recupera_valore_da_file(Campi(Indice - 1))
                                     End If
 
                                 End If
@@ -669,32 +669,32 @@ Module DriverFile_SD_Card
                             End If
                         ElseIf TestoCampoFile = CAMPO_HEADER_STEP Then
                             If FileNoHeaderDeleteRicetta = False Then 'leggo solo se è la ricetta cercata
-                                ' Path(0) is the empty text before the first '<', so Path(1) is
+                                ' Campi(0) is the empty text before the first '<', so Campi(1) is
                                 ' the "S>" field. Steps marked 0 are skipped and active steps are
                                 ' packed from index 0, so a step's index in memory can differ from
                                 ' its position in the file.
-                                If Recupera_valore_da_file(Path(1)) <> 0 Then 'salto tutti gli step non attivi
+                                If Recupera_valore_da_file(Campi(1)) <> 0 Then 'salto tutti gli step non attivi
                                     indice_Step = indice_Step + 1
                                     Array_StepRicetta(indice_Step - 1).StepATTIVO = True
-                                    For Indice = 1 To Path.Length
-                                        If Mid(Path(Indice - 1), 1, 2) = "L>" Then
-                                            Array_StepRicetta(indice_Step - 1).Utensile = Recupera_testo_da_file(Path(Indice - 1))
+                                    For Indice = 1 To Campi.Length
+                                        If Mid(Campi(Indice - 1), 1, 2) = "L>" Then
+                                            Array_StepRicetta(indice_Step - 1).Utensile = Recupera_testo_da_file(Campi(Indice - 1))
                                         End If
-                                        If Mid(Path(Indice - 1), 1, 2) = "V>" Then
-                                            Array_StepRicetta(indice_Step - 1).Velocita = Recupera_valore_da_file(Path(Indice - 1))
+                                        If Mid(Campi(Indice - 1), 1, 2) = "V>" Then
+                                            Array_StepRicetta(indice_Step - 1).Velocita = Recupera_valore_da_file(Campi(Indice - 1))
                                         End If
-                                        If Mid(Path(Indice - 1), 1, 2) = "T>" Then
-                                            Array_StepRicetta(indice_Step - 1).Tempo = Recupera_TempoOrario_da_file(Path(Indice - 1))
+                                        If Mid(Campi(Indice - 1), 1, 2) = "T>" Then
+                                            Array_StepRicetta(indice_Step - 1).Tempo = Recupera_TempoOrario_da_file(Campi(Indice - 1))
                                         End If
-                                        If Mid(Path(Indice - 1), 1, 2) = "C>" Then
-                                            Array_StepRicetta(indice_Step - 1).Temperatura = Recupera_Temperatura_da_file(Path(Indice - 1))
+                                        If Mid(Campi(Indice - 1), 1, 2) = "C>" Then
+                                            Array_StepRicetta(indice_Step - 1).Temperatura = Recupera_Temperatura_da_file(Campi(Indice - 1))
                                         End If
-                                        If Mid(Path(Indice - 1), 1, 2) = "F>" Then
+                                        If Mid(Campi(Indice - 1), 1, 2) = "F>" Then
                                             ' The flag text is hex, so "&H" is put in front for
                                             ' Val; "A" gives 10, which sets bits 1 and 3. If both
                                             ' pulse bits are set, Pulse ends as 2 because bit3 is
                                             ' tested last.
-                                            Valore_Flag = CInt(Val("&H" & Recupera_testo_da_file(Path(Indice - 1)) & "&"))
+                                            Valore_Flag = CInt(Val("&H" & Recupera_testo_da_file(Campi(Indice - 1)) & "&"))
                                             'ok leggo testato il flag che mi dice al campo STD che tipologia
                                             If (Valore_Flag And 1) <> 0 Then
                                                 Array_StepRicetta(indice_Step - 1).Pulse = 1
@@ -717,18 +717,18 @@ Module DriverFile_SD_Card
                                 ' Every ingredient line of the matching recipe is counted, blank
                                 ' ones included, so its 20 lines fill indices 0 to 19.
                                 indice_ingrediente = indice_ingrediente + 1
-                                For Indice = 1 To Path.Length
-                                    If Mid(Path(Indice - 1), 1, 2) = "X>" Then
-                                        Array_StepIngredienti(indice_ingrediente - 1).StepRiferimento = Recupera_valore_da_file(Path(Indice - 1))
+                                For Indice = 1 To Campi.Length
+                                    If Mid(Campi(Indice - 1), 1, 2) = "X>" Then
+                                        Array_StepIngredienti(indice_ingrediente - 1).StepRiferimento = Recupera_valore_da_file(Campi(Indice - 1))
                                     End If
-                                    If Mid(Path(Indice - 1), 1, 2) = "M>" Then
-                                        Array_StepIngredienti(indice_ingrediente - 1).Ingrediente = Recupera_testo_da_file(Path(Indice - 1))
+                                    If Mid(Campi(Indice - 1), 1, 2) = "M>" Then
+                                        Array_StepIngredienti(indice_ingrediente - 1).Ingrediente = Recupera_testo_da_file(Campi(Indice - 1))
                                     End If
-                                    If Mid(Path(Indice - 1), 1, 2) = "Q>" Then
-                                        Array_StepIngredienti(indice_ingrediente - 1).Quantita = Recupera_valore_da_file(Path(Indice - 1))
+                                    If Mid(Campi(Indice - 1), 1, 2) = "Q>" Then
+                                        Array_StepIngredienti(indice_ingrediente - 1).Quantita = Recupera_valore_da_file(Campi(Indice - 1))
                                     End If
-                                    If Mid(Path(Indice - 1), 1, 2) = "D>" Then
-                                        ValoreLetto = Recupera_testo_da_file(Path(Indice - 1))
+                                    If Mid(Campi(Indice - 1), 1, 2) = "D>" Then
+                                        ValoreLetto = Recupera_testo_da_file(Campi(Indice - 1))
 
                                         Array_StepIngredienti(indice_ingrediente - 1).TipoMisura = 0
                                         ' Only the first character counts. It is "_" when no unit
@@ -780,7 +780,7 @@ Module DriverFile_SD_Card
     Public Function SD_card_CancellaRicette_Esistenti(ByVal FileSave As String) As Boolean
         Dim NumeroFile As Integer
         Dim Path_Cartella As String
-        Dim Path() As String
+        Dim Campi() As String
         Dim PathNome As String
 
         Dim i As Integer
@@ -789,7 +789,7 @@ Module DriverFile_SD_Card
         Dim FileNoHeaderDeleteRicetta As Boolean
         Dim Letto As String
         Dim Lettura As String
-        Dim ContaRitornoCarrello As Byte
+        Dim IndiceCampoRicetta As Byte
 
         Dim Array_StampaFileDiTesto As New ArrayList
         Dim TestoCampoFile As String
@@ -832,14 +832,14 @@ Module DriverFile_SD_Card
                         Letto = reader.ReadLine
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Letto)
                         Application.DoEvents()
-                        Path = Split(Letto, "<")
+                        Campi = Split(Letto, "<")
                         ' leggo il contenuto del campo file (STD)
                         TestoCampoFile = Mid(Letto, 1, 3)
                         If TestoCampoFile = CAMPO_HEADER_FILE Then
-                            For i = 1 To Path.Length
-                                CampoTest = Mid(Path(i - 1), 1, 2)
+                            For i = 1 To Campi.Length
+                                CampoTest = Mid(Campi(i - 1), 1, 2)
                                 If CampoTest = "U>" Then
-                                    IndiceGenerale_Ricette = CInt(Val(Mid(Path(i - 1), 3)))
+                                    IndiceGenerale_Ricette = CInt(Val(Mid(Campi(i - 1), 3)))
                                 End If
                             Next i
                             ' decremento numero ricette
@@ -847,22 +847,22 @@ Module DriverFile_SD_Card
                             Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_FILE, 0)
                             Array_StampaFileDiTesto.Add(Riga)
                         ElseIf TestoCampoFile = CAMPO_HEADER_RICETTA Then 'ho trovato testata che mi indica inizio di una ricetta
-                            ContaRitornoCarrello = 1
+                            IndiceCampoRicetta = 1
                             FileNoHeaderDeleteRicetta = False
                             NomeRicetta = ""
-                            For i = 1 To Path.Length
-                                CampoTest = Mid(Path(i - 1), 1, 2)
+                            For i = 1 To Campi.Length
+                                CampoTest = Mid(Campi(i - 1), 1, 2)
                                 If CampoTest = "R>" Then
-                                    ContaRitornoCarrello = CByte(Val(Mid(Path(i - 1), 3)))
+                                    IndiceCampoRicetta = CByte(Val(Mid(Campi(i - 1), 3)))
                                 End If
                                 If CampoTest = "Y>" Then
-                                    Lettura = Mid(Path(i - 1), 3)
+                                    Lettura = Mid(Campi(i - 1), 3)
                                     NomeRicetta = Mid(Lettura, 1, InStr(1, Lettura, "__") - 1)
                                 End If
                             Next i
                             ' Headers with R> 0 or with no name are dropped with all their lines,
                             ' so a rewrite also removes free slots.
-                            If ContaRitornoCarrello = 0 Then
+                            If IndiceCampoRicetta = 0 Then
                                 FileNoHeaderDeleteRicetta = True
                             End If
                             If NomeRicetta = "" Then
@@ -890,7 +890,7 @@ Module DriverFile_SD_Card
 
                     'salvo linea file nella cartella e su sd card
 
-                    Dim Descrizione As String = ""
+                    Dim TestoFile As String = ""
                     Dim FileFlag As Byte = 2
                     Dim FileWriter As Object = CreateObject("ADODB.Stream")
 
@@ -898,9 +898,9 @@ Module DriverFile_SD_Card
                     FileWriter.open()
                     For i = 1 To Array_StampaFileDiTesto.Count
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Array_StampaFileDiTesto(i - 1))
-                        Descrizione = Descrizione + UCase(Array_StampaFileDiTesto(i - 1)) + vbCrLf
+                        TestoFile = TestoFile + UCase(Array_StampaFileDiTesto(i - 1)) + vbCrLf
                     Next i
-                    FileWriter.WriteText(Descrizione)
+                    FileWriter.WriteText(TestoFile)
                     FileWriter.SaveToFile(PathNome & FileSave, FileFlag)
                     FileWriter.Close()
                     FileWriter = Nothing
@@ -927,7 +927,7 @@ Module DriverFile_SD_Card
     Public Function SD_card_SalvaRicettaEsistente(ByVal FileSave As String) As Boolean
         Dim NumeroFile As Integer
         Dim Path_Cartella As String
-        Dim Path() As String
+        Dim Campi() As String
         Dim PathNome As String
 
         Dim i As Integer
@@ -936,7 +936,7 @@ Module DriverFile_SD_Card
         Dim FileNoHeaderDeleteRicetta As Boolean
         Dim Letto As String
         Dim Lettura As String
-        Dim ContaRitornoCarrello As Byte
+        Dim IndiceCampoRicetta As Byte
 
         Dim Array_StampaFileDiTesto As New ArrayList
         Dim TestoCampoFile As String
@@ -978,14 +978,14 @@ Module DriverFile_SD_Card
                         Letto = reader.ReadLine
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Letto)
                         Application.DoEvents()
-                        Path = Split(Letto, "<")
+                        Campi = Split(Letto, "<")
                         ' leggo il contenuto del campo file (STD)
                         TestoCampoFile = Mid(Letto, 1, 3)
                         If TestoCampoFile = CAMPO_HEADER_FILE Then
-                            For i = 1 To Path.Length
-                                CampoTest = Mid(Path(i - 1), 1, 2)
+                            For i = 1 To Campi.Length
+                                CampoTest = Mid(Campi(i - 1), 1, 2)
                                 If CampoTest = "U>" Then
-                                    IndiceGenerale_Ricette = CInt(Val(Mid(Path(i - 1), 3)))
+                                    IndiceGenerale_Ricette = CInt(Val(Mid(Campi(i - 1), 3)))
                                 End If
                             Next i
                             ' An update keeps the recipe count as read.
@@ -993,23 +993,23 @@ Module DriverFile_SD_Card
                             Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_FILE, 0)
                             Array_StampaFileDiTesto.Add(Riga)
                         ElseIf TestoCampoFile = CAMPO_HEADER_RICETTA Then 'ho trovato testata che mi indica inizio di una ricetta
-                            ContaRitornoCarrello = 1
+                            IndiceCampoRicetta = 1
                             FileNoHeaderDeleteRicetta = False
                             NomeRicetta = ""
                             RicettaModificata = False
-                            For i = 1 To Path.Length
-                                CampoTest = Mid(Path(i - 1), 1, 2)
+                            For i = 1 To Campi.Length
+                                CampoTest = Mid(Campi(i - 1), 1, 2)
                                 If CampoTest = "R>" Then
-                                    ContaRitornoCarrello = CByte(Val(Mid(Path(i - 1), 3)))
+                                    IndiceCampoRicetta = CByte(Val(Mid(Campi(i - 1), 3)))
                                 End If
                                 If CampoTest = "Y>" Then
-                                    Lettura = Mid(Path(i - 1), 3)
+                                    Lettura = Mid(Campi(i - 1), 3)
                                     NomeRicetta = Mid(Lettura, 1, InStr(1, Lettura, "__") - 1)
                                 End If
                             Next i
                             ' As in the delete case, headers with R> 0 or with no name are dropped
                             ' with all their lines, so an update also removes free slots.
-                            If ContaRitornoCarrello = 0 Then
+                            If IndiceCampoRicetta = 0 Then
                                 FileNoHeaderDeleteRicetta = True
                             End If
                             If NomeRicetta = "" Then
@@ -1053,7 +1053,7 @@ Module DriverFile_SD_Card
 
                     'salvo linea file nella cartella e su sd card
 
-                    Dim Descrizione As String = ""
+                    Dim TestoFile As String = ""
                     Dim FileFlag As Byte = 2
                     Dim FileWriter As Object = CreateObject("ADODB.Stream")
 
@@ -1061,9 +1061,9 @@ Module DriverFile_SD_Card
                     FileWriter.open()
                     For i = 1 To Array_StampaFileDiTesto.Count
                         frmWork.ProgressBar1.Value = frmWork.ProgressBar1.Value + Len(Array_StampaFileDiTesto(i - 1))
-                        Descrizione = Descrizione + UCase(Array_StampaFileDiTesto(i - 1)) + vbCrLf
+                        TestoFile = TestoFile + UCase(Array_StampaFileDiTesto(i - 1)) + vbCrLf
                     Next i
-                    FileWriter.WriteText(Descrizione)
+                    FileWriter.WriteText(TestoFile)
                     FileWriter.SaveToFile(PathNome & FileSave, FileFlag)
                     FileWriter.Close()
                     FileWriter = Nothing
