@@ -162,7 +162,7 @@ Module DriverFile_SD_Card
 
             ' The header count is written with format "000", so at 999 one more save would need
             ' four digits.
-            If IndiceGenerale_Ricette >= 999 Then
+            If IndiceGenerale_Ricette >= MAX_RICETTE_MEMORIA Then
                 ErroreScrivi = True
                 Call Generic_Error_Message(Array_TabellaLingue(LinguaSelezionata, 86))
             End If
@@ -209,9 +209,9 @@ Module DriverFile_SD_Card
                     Riga = Riga & "<O>" & Format(IndiceGenerale_Operazioni, "00")
                 Case CAMPO_HEADER_STEP
                     If Array_StepRicetta(IndiceCampo).StepATTIVO = True Then
-                        Riga = "<S>" & "1"
+                        Riga = CAMPO_HEADER_STEP & "1"
                     Else
-                        Riga = "<S>" & "0"
+                        Riga = CAMPO_HEADER_STEP & "0"
                     End If
                     Riga = Riga & "<L>" & Left(Array_StepRicetta(IndiceCampo).Utensile & "__" & Intestazione, 32).ToUpper
                     Riga = Riga & "<V>" & Format(Array_StepRicetta(IndiceCampo).Velocita, "00")
@@ -219,7 +219,7 @@ Module DriverFile_SD_Card
                         ' When a step waits on temperature, a time equal to the sentinel value is
                         ' written as "NULL_". Recupera_TempoOrario_da_file turns "NULL_" back into
                         ' the same sentinel, so the marker survives a load and save.
-                        If Array_StepRicetta(IndiceCampo).Tempo = CDate("01/01/2010 00:00:00") Then
+                        If Array_StepRicetta(IndiceCampo).Tempo = CDate(Tempo_Valore_NULL) Then
                             Riga = Riga & "<T>NULL_"
                         Else
                             Riga = Riga & "<T>" & Format(Converti_tempo_To_Secondi(Array_StepRicetta(IndiceCampo).Tempo), "00000")
@@ -232,7 +232,7 @@ Module DriverFile_SD_Card
                         ' 255 is stored as "-300", and Recupera_Temperatura_da_file maps "-300"
                         ' back to 255. Any other value is written as four digits, and inactive
                         ' steps always store "0000".
-                        If Array_StepRicetta(IndiceCampo).Temperatura = 255 Then
+                        If Array_StepRicetta(IndiceCampo).Temperatura = Const_OFFTemperatura Then
                             Riga = Riga & "<C>-300"
                         Else
                             Riga = Riga & "<C>" & Format(Array_StepRicetta(IndiceCampo).Temperatura, "0000")
@@ -306,7 +306,7 @@ Module DriverFile_SD_Card
                     Riga = Riga & "<Z>" & Format(IndiceGenerale_StepIngrediente, "00")
                     Riga = Riga & "<O>" & Format(IndiceGenerale_Operazioni, "00")
                 Case CAMPO_HEADER_STEP
-                    Riga = "<S>" & "0"
+                    Riga = CAMPO_HEADER_STEP & "0"
                     Riga = Riga & "<L>" & Left("__" & Intestazione, 32).ToUpper
                     Riga = Riga & "<V>" & "00"
                     Riga = Riga & "<T>" & "00000"
@@ -444,14 +444,14 @@ Module DriverFile_SD_Card
                                     Array_StampaFileDiTesto.Add(Riga)
 
                                     'scrivo gli step
-                                    For x = 1 To 20
+                                    For x = 1 To MAX_STEP_RICETTA
                                         Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_STEP, x - 1)
                                         Array_StampaFileDiTesto.Add(Riga)
                                     Next x
 
 
                                     'scrivo gli ingredienti
-                                    For x = 1 To 20
+                                    For x = 1 To MAX_STEP_INGREDIENTE
                                         Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_INGREDIENTE, x - 1)
                                         Array_StampaFileDiTesto.Add(Riga)
                                     Next x
@@ -480,12 +480,12 @@ Module DriverFile_SD_Card
                     Array_StampaFileDiTesto.Add(Riga)
 
                     'scrivo gli step
-                    For x = 1 To 20
+                    For x = 1 To MAX_STEP_RICETTA
                         Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_STEP, x - 1)
                         Array_StampaFileDiTesto.Add(Riga)
                     Next x
                     'scrivo gli ingredienti
-                    For x = 1 To 20
+                    For x = 1 To MAX_STEP_INGREDIENTE
                         Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_INGREDIENTE, x - 1)
                         Array_StampaFileDiTesto.Add(Riga)
                     Next x
@@ -556,13 +556,13 @@ Module DriverFile_SD_Card
     Public Function Recupera_TempoOrario_da_file(ByVal Valore As String) As Date
         Dim numTempo As Long
         Dim Ore, minuti, secondi As Byte
-        Dim Risultato As Date = CDate("01/01/2010 00:00:00")
+        Dim Risultato As Date = CDate(Tempo_Valore_NULL)
         numTempo = CLng(Val(Mid(Valore, 3)))
 
         ' "NULL_" is checked on the text itself. The Val of 0 computed above is not used in that
         ' case.
         If Mid(Valore, 3) = "NULL_" Then
-            Risultato = CDate("01/01/2010 00:00:00")
+            Risultato = CDate(Tempo_Valore_NULL)
         Else
             'calcolo numero ore intere di tempo
             Ore = CByte(numTempo \ 3600)
@@ -579,11 +579,11 @@ Module DriverFile_SD_Card
     End Function
 
     Public Function Recupera_Temperatura_da_file(ByVal Valore As String) As Integer
-        Dim Risultato As Integer = 255
+        Dim Risultato As Integer = Const_OFFTemperatura
         Dim ValoreLetto As String
         ValoreLetto = Mid(Valore, 3)   'tolgo i primi due caratteri
         If ValoreLetto = ("-300") Then
-            Risultato = 255
+            Risultato = Const_OFFTemperatura
         Else
             Risultato = CInt(Val(ValoreLetto))
         End If
@@ -1032,12 +1032,12 @@ Module DriverFile_SD_Card
                                 Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_RICETTA, 1)
                                 Array_StampaFileDiTesto.Add(Riga)
 
-                                For i = 1 To 20
+                                For i = 1 To MAX_STEP_RICETTA
                                     Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_STEP, i - 1)
                                     Array_StampaFileDiTesto.Add(Riga)
                                 Next i
 
-                                For i = 1 To 20
+                                For i = 1 To MAX_STEP_INGREDIENTE
                                     Riga = SD_card_Converti_CampoRicetta(CAMPO_HEADER_INGREDIENTE, i - 1)
                                     Array_StampaFileDiTesto.Add(Riga)
                                 Next i

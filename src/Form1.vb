@@ -110,21 +110,21 @@ Public Class Form1
 
         ' gestione grafica dei tasti
 
-        If IndiceGenerale_Ricette >= 999 Then
+        If IndiceGenerale_Ricette >= MAX_RICETTE_MEMORIA Then
             btn_Memorizza.Enabled = False
         Else
             btn_Memorizza.Enabled = True
 
         End If
 
-        If IndiceGenerale_StepRicetta >= 20 Then
+        If IndiceGenerale_StepRicetta >= MAX_STEP_RICETTA Then
             btn_NewStep.Enabled = False
         Else
             btn_NewStep.Enabled = True
 
         End If
 
-        If IndiceGenerale_StepIngrediente >= 20 Then
+        If IndiceGenerale_StepIngrediente >= MAX_STEP_INGREDIENTE Then
             btn_NewIngrediente.Enabled = False
         Else
             btn_NewIngrediente.Enabled = True
@@ -214,7 +214,7 @@ Public Class Form1
         End If
 
         ' Gestione temperatura
-        If Array_StepRicetta(Indice - 1).Temperatura = 255 Then
+        If Array_StepRicetta(Indice - 1).Temperatura = Const_OFFTemperatura Then
             ' A Temperatura of 255 marks a step without temperature.
             Me.CheckState_Temp.CheckState = CheckState.Unchecked
             Me.Step_SetTemperatura.Enabled = False
@@ -240,7 +240,7 @@ Public Class Form1
 
         ' Gestione Tempo
 
-        If Array_StepRicetta(Indice - 1).Tempo = CDate("01/01/2010 00:00:00") Then
+        If Array_StepRicetta(Indice - 1).Tempo = CDate(Tempo_Valore_NULL) Then
             ' A Tempo of 01/01/2010 00:00:00 marks a step without time and is shown as midnight
             ' today. That string reads the same in day-first and month-first cultures.
             Me.Step_Tempo.Value = CDate(Now.Date & " 00:00:00")
@@ -344,7 +344,7 @@ Public Class Form1
         If ListBox1.SelectedIndex >= 0 Then
 
             NomeRicettaDaModificare = ListBox1.SelectedItem.ToString
-            SD_card_LeggiRicetta_da_File("USER\USER.XML", NomeRicettaDaModificare)
+            SD_card_LeggiRicetta_da_File(PATH_SAVE_RICETTA, NomeRicettaDaModificare)
             TextBox1.Text = NomeRicettaDaModificare
             TextBox2.Text = DescrizioneNuovaRicetta
             FinestraSelezionata(GroupBox_Mem1)
@@ -419,7 +419,7 @@ Public Class Form1
 
                     ' The main panel returns only if saving succeeds; after a failed save the
                     ' change list stays open.
-                    If SD_card_SalvaRicettaEsistente("USER\USER.XML") = True Then
+                    If SD_card_SalvaRicettaEsistente(PATH_SAVE_RICETTA) = True Then
                         FinestraSelezionata(GroupBox_Principale)
 
                     End If
@@ -608,7 +608,7 @@ Public Class Form1
                                     ' shifting the ingredients that follow it down over it and
                                     ' emptying slot 20; a later step's ingredient goes down with
                                     ' its step.
-                                    For i = 1 To 20
+                                    For i = 1 To MAX_STEP_INGREDIENTE
                                         If Array_StepIngredienti(i - 1).StepRiferimento = IndiceModifica_StepRicetta Then
                                             For j = i To 19
                                                 Array_StepIngredienti(j - 1) = Array_StepIngredienti(j)
@@ -668,7 +668,7 @@ Public Class Form1
                         ' and target step 2, i becomes 3, the step-3 ingredient moves up one slot
                         ' and the new one is stored at position 3. With no later step's
                         ' ingredient it goes into the first free slot, the one just counted.
-                        For i = 1 To 20
+                        For i = 1 To MAX_STEP_INGREDIENTE
 
                             If (Array_StepIngredienti(i - 1).StepRiferimento > IndiceModifica_StepRicetta) And (StepInserito = False) Then
 
@@ -760,7 +760,7 @@ Public Class Form1
                 If MsgBox(Array_TabellaLingue(LinguaSelezionata, 57), MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes _
                 Then
                     If MsgBox(Array_TabellaLingue(LinguaSelezionata, 54), MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
-                        If SD_card_CancellaRicette_Esistenti("USER\USER.XML") = True Then FinestraSelezionata(Me.GroupBox_Principale)
+                        If SD_card_CancellaRicette_Esistenti(PATH_SAVE_RICETTA) = True Then FinestraSelezionata(Me.GroupBox_Principale)
                     End If
                 End If
 
@@ -997,7 +997,7 @@ Public Class Form1
         Select Case StatoEsecuzioneProgramma
 
             Case EnumEsecuzioneProgramma.MEMORIZZAZIONE
-                If SD_card_SalvaNuovaRicetta("USER\USER.XML") Then FinestraSelezionata(Me.GroupBox_Principale)
+                If SD_card_SalvaNuovaRicetta(PATH_SAVE_RICETTA) Then FinestraSelezionata(Me.GroupBox_Principale)
 
             Case EnumEsecuzioneProgramma.MODIFICA
                 OperazioneModificaRicetta = EnumModificaRicetta.ATTESA

@@ -36,12 +36,12 @@ Module Funzioni_Ricetta
         NomeNuovaRicetta = ""
         DescrizioneNuovaRicetta = ""
 
-        For i As Integer = 1 To 20
+        For i As Integer = 1 To MAX_STEP_RICETTA
             Array_StepRicetta(i - 1).Pulse = 0
             Array_StepRicetta(i - 1).WaitTemp = False
             Array_StepRicetta(i - 1).FunzioneNext = False
-            Array_StepRicetta(i - 1).Temperatura = 255
-            Array_StepRicetta(i - 1).Tempo = "01/01/2010 00:00:00"
+            Array_StepRicetta(i - 1).Temperatura = Const_OFFTemperatura
+            Array_StepRicetta(i - 1).Tempo = Tempo_Valore_NULL
             Array_StepRicetta(i - 1).Utensile = ""
             Array_StepRicetta(i - 1).Velocita = 0
             Array_StepRicetta(i - 1).StepATTIVO = False
@@ -49,7 +49,7 @@ Module Funzioni_Ricetta
         Next
 
         'Azzeramento Array Ingredienti
-        For i As Integer = 1 To 20
+        For i As Integer = 1 To MAX_STEP_INGREDIENTE
             Array_StepIngredienti(i - 1).Descrizione = ""
             Array_StepIngredienti(i - 1).Ingrediente = ""
             Array_StepIngredienti(i - 1).Quantita = 0
@@ -69,12 +69,12 @@ Module Funzioni_Ricetta
 
         Array_StepRicetta(Indice - 1).Temperatura = CInt(Form1.Step_SetTemperatura.Value)
         If Form1.CheckState_Temp.Checked = False Then
-            Array_StepRicetta(Indice - 1).Temperatura = 255 'VALORE STEP DISABILITATO
+            Array_StepRicetta(Indice - 1).Temperatura = Const_OFFTemperatura 'VALORE STEP DISABILITATO
         End If
 
         Array_StepRicetta(Indice - 1).Tempo = Form1.Step_Tempo.Value
         If Form1.CheckState_Time.Checked = False Then
-            Array_StepRicetta(Indice - 1).Tempo = "01/01/2010 00:00:00" 'VALORE STEP DISABILITATO
+            Array_StepRicetta(Indice - 1).Tempo = Tempo_Valore_NULL 'VALORE STEP DISABILITATO
         End If
 
 
